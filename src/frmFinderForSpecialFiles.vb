@@ -138,8 +138,8 @@ Friend Class frmFinderForSpecialFiles
                 sf = System.IO.Directory.GetFiles(folderpath, spattern, System.IO.SearchOption.AllDirectories)
                 Dim folders() As String = System.IO.Directory.GetDirectories(folderpath)
                 ' Only the immediate subfolders are counted. With 5 of them the upper bound is 4,
-                ' which gives 3.
-                ifolders = -1 + folders.GetUpperBound(0)
+                ' and 1 is added to give 5.
+                ifolders = 1 + folders.GetUpperBound(0)
             Else
                 sf = System.IO.Directory.GetFiles(folderpath, spattern, System.IO.SearchOption.TopDirectoryOnly)
                 ifolders = 1
@@ -158,7 +158,7 @@ Friend Class frmFinderForSpecialFiles
             If chkIncludeSubfolders.CheckState = CheckState.Checked Then
                 sf_all = System.IO.Directory.GetFiles(folderpath, spattern_joint, System.IO.SearchOption.AllDirectories)
                 Dim folders() As String = System.IO.Directory.GetDirectories(folderpath)
-                ifolders = -1 + folders.GetUpperBound(0)
+                ifolders = 1 + folders.GetUpperBound(0)
             Else
                 sf_all = System.IO.Directory.GetFiles(folderpath, spattern_joint, System.IO.SearchOption.TopDirectoryOnly)
                 ifolders = 1

@@ -97,4 +97,36 @@ Public Class FinderTests
         Assert.StartsWith("File version: " & d.Year & "-" & MonthName(d.Month).Substring(0, 3).ToUpper & "-" & d.ToString("dd") & "T", form.Label6.Text)
     End Sub
 
+    ' The program's own way to a start folder: the stored folder, taken on Cancel.
+    Private Sub ChooseFolder(ByVal folder As String)
+        File.WriteAllText(ini, folder)
+        Answer("Cancel")
+        form.cmdSelectFolder.PerformClick()
+    End Sub
+
+    <Theory>
+    <InlineData("", True, "3 files found in 3 folders", "one.vb a/two.vb c/inner/three.vb")>
+    <InlineData("", False, "1 files found in 1 folders", "one.vb")>
+    <InlineData("*.txt", True, "4 files found in 3 folders", "one.vb a/two.vb b/four.txt c/inner/three.vb")>
+    <InlineData("*.txt", False, "1 files found in 1 folders", "one.vb")>
+    Public Sub FileSearchListsMatchingFiles(ByVal patternB As String, ByVal subfolders As Boolean, ByVal amount As String, ByVal names As String)
+        MakeFile("one.vb", "12345")
+        MakeFile("a/two.vb", "1234567")
+        MakeFile("b/four.txt", "123")
+        MakeFile("b/five.vbx", "1")
+        MakeFile("c/inner/three.vb", "")
+        ChooseFolder(root)
+        form.txtPatternB.Text = patternB
+        form.chkIncludeSubfolders.Checked = subfolders
+        form.chkInListbox.Checked = subfolders
+        form.cmdStartSearch.PerformClick()
+        Dim expected = names.Split(" "c).Select(Function(n) Path.Combine(root, n)).ToArray()
+        Assert.Equal(expected.OrderBy(Function(n) n), form.ListBox.Items.Cast(Of String)().OrderBy(Function(n) n))
+        Assert.Equal(subfolders, form.ListBox.GetItemChecked(0))
+        Assert.Equal(amount, form.txtAmount.Text)
+        Dim size As Long = expected.Sum(Function(n) New FileInfo(n).Length)
+        Assert.EndsWith(" = " & Format(size, "#,###,###,##0") & " bytes", form.txtSize.Text)
+        Assert.True(form.cmdContents.Visible)
+    End Sub
+
 End Class
