@@ -104,6 +104,31 @@ Public Class FinderTests
         form.cmdSelectFolder.PerformClick()
     End Sub
 
+    <Fact>
+    Public Sub SelectFolderOkStoresTheChosenFolder()
+        MakeFile("chosen/sub/x.vb", "")
+        Dim chosen As String = Path.Combine(root, "chosen")
+        File.WriteAllText(ini, root & "/a/much/longer/folder/name")
+        Answer(chosen)
+        form.cmdSelectFolder.PerformClick()
+        Assert.Equal(chosen, File.ReadAllText(ini))
+        Assert.True(form.txtPath.Visible)
+        Assert.Equal(chosen, form.txtPath.Text)
+        Assert.Equal({Path.Combine(chosen, "sub")}, form.mydir.Items.Cast(Of String)())
+    End Sub
+
+    <Fact>
+    Public Sub SelectFolderCancelTakesTheStoredFolderOnlyIfItExists()
+        ChooseFolder(root & "/gone")
+        Assert.Equal(root & "/gone", form.dlgSelectfolder.SelectedPath)
+        Assert.False(form.txtPath.Visible)
+        MakeFile("sub/x.vb", "")
+        ChooseFolder(root)
+        Assert.True(form.txtPath.Visible)
+        Assert.Equal(root, form.txtPath.Text)
+        Assert.Equal({Path.Combine(root, "sub")}, form.mydir.Items.Cast(Of String)())
+    End Sub
+
     <Theory>
     <InlineData("", True, "3 files found in 3 folders", "one.vb a/two.vb c/inner/three.vb")>
     <InlineData("", False, "1 files found in 1 folders", "one.vb")>
@@ -127,6 +152,116 @@ Public Class FinderTests
         Dim size As Long = expected.Sum(Function(n) New FileInfo(n).Length)
         Assert.EndsWith(" = " & Format(size, "#,###,###,##0") & " bytes", form.txtSize.Text)
         Assert.True(form.cmdContents.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub FileSearchReportsNoMatchAndRefusesAShortPath()
+        MakeFile("one.vb", "")
+        ChooseFolder(root)
+        form.txtPatternA.Text = "*.cs"
+        form.cmdStartSearch.PerformClick()
+        Assert.Equal({"NO FILES WITH SELECTED EXTENSION(S) FOND IN PATH"}, form.ListBox.Items.Cast(Of String)())
+        Assert.True(form.bNoFile)
+        Assert.False(form.cmdContents.Visible)
+        form.txtPath.Text = "/tm"
+        Answer("OK")
+        form.cmdStartSearch.PerformClick()
+        Assert.Equal("Exiting: You cannot select /tm as starting point." & vbCrLf & vbCrLf & "Please select a real folder", shown.Last())
+        Assert.Equal(1, form.ListBox.Items.Count)
+    End Sub
+
+    ' A file search for *.vb under root, then a content search for text.
+    Private Sub SearchContents(ByVal text As String)
+        ChooseFolder(root)
+        form.cmdStartSearch.PerformClick()
+        form.txtSearch.Text = text
+        Answer("OK")
+        form.cmdContents.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub ContentSearchListsCheckedFilesHoldingTheString()
+        Dim one As String = MakeFile("one.vb", "Dim Hello As String")
+        Dim two As String = MakeFile("a/two.vb", "hello world")
+        MakeFile("b/three.vb", "nothing")
+        SearchContents(" HELLO ")
+        Assert.Equal("count now: 3", shown.Last())
+        Assert.Equal("hello", form.txtSearch.Text)
+        Assert.Equal({two, one}, form.lstFound.Items.Cast(Of String)().OrderBy(Function(n) n))
+        Assert.Equal("2", form.txtCount.Text)
+
+        form._optCaseSensitive_0.Checked = True
+        form.txtSearch.Text = "Hello"
+        Answer("OK")
+        form.cmdContents.PerformClick()
+        Assert.Equal({one}, form.lstFound.Items.Cast(Of String)())
+
+        form._optCaseSensitive_1.Checked = True
+        form.ListBox.SetItemChecked(form.ListBox.Items.IndexOf(one), False)
+        Answer("OK")
+        form.cmdContents.PerformClick()
+        Assert.Equal({two}, form.lstFound.Items.Cast(Of String)())
+        Assert.Equal("1", form.txtCount.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ContentSearchReportsNothingFound()
+        MakeFile("one.vb", "nothing")
+        SearchContents("hello")
+        Assert.Equal({"NO FILE WITH SELECTED STRING WAS FOUND IN FILE SELECTION"}, form.lstFound.Items.Cast(Of String)())
+        Assert.Equal("0", form.txtCount.Text)
+
+        form.txtPatternA.Text = "*.cs"
+        form.cmdStartSearch.PerformClick()
+        form.cmdContents.PerformClick()
+        Assert.Equal({"YOU CANNOT SEARCH BECAUSE THERE WERE NO FILES FOUND"}, form.lstFound.Items.Cast(Of String)())
+    End Sub
+
+    <Fact>
+    Public Sub ClickOnAFoundFileShowsEachHitInContext()
+        Dim near As String = MakeFile("near.vb", "Hello," & vbCrLf & vbCrLf & "and HELLO")
+        Dim far As String = MakeFile("far.vb", New String("x"c, 1000) & "hello" & New String("y"c, 2000))
+        SearchContents("hello")
+        Dim caption As String = near & " OK=find next place: "
+        Dim context As String = "Hello," & vbCrLf & "and HELLO"
+        Clipboard.SetText("before")
+        shown.Clear()
+        Answer("OK", "OK")
+        form.lstFound.SelectedItem = near
+        Assert.Equal({caption & context, caption & context}, shown)
+        Assert.Equal(context, Clipboard.GetText())
+
+        shown.Clear()
+        form.chkCopyMsgBox.Checked = False
+        Clipboard.SetText("before")
+        Answer("Cancel")
+        form.lstFound.SelectedItem = far
+        ' The hit at 1001 shows characters 501 to 2201.
+        Assert.Equal({far & " OK=find next place: " & New String("x"c, 500) & "hello" & New String("y"c, 1196)}, shown)
+        Assert.Equal("before", Clipboard.GetText())
+    End Sub
+
+    <Fact>
+    Public Sub SaveWritesTheChosenListOneNameALine()
+        Answer("OK")
+        form.cmdSave.PerformClick()
+        form._optSave_0.Checked = True
+        Answer("OK")
+        form.cmdSave.PerformClick()
+        Assert.Equal({"Exiting: No selection!", "Exiting: No files names to save!"}, shown)
+
+        Dim one As String = MakeFile("one.vb", "hello")
+        Dim two As String = MakeFile("two.vb", "nothing")
+        SearchContents("hello")
+        Dim files As String = Path.Combine(root, "files.txt")
+        Answer(files)
+        form.cmdSave.PerformClick()
+        Assert.Equal({one, two}, File.ReadAllLines(files).OrderBy(Function(n) n))
+        Dim found As String = Path.Combine(root, "found.txt")
+        form._optSave_1.Checked = True
+        Answer(found)
+        form.cmdSave.PerformClick()
+        Assert.Equal({one}, File.ReadAllLines(found))
     End Sub
 
 End Class
