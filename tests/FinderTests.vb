@@ -1,6 +1,3 @@
-Imports System.IO
-Imports FinderForSpecial
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ' Each test drives the program's own form. Its message boxes and dialogs are modal: Answer queues

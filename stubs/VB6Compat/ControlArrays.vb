@@ -1,6 +1,4 @@
 ' Stand-in for the VB6 compatibility library: the control arrays that the form's designer code makes.
-Imports System.ComponentModel
-Imports System.Windows.Forms
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 

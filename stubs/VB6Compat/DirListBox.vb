@@ -1,5 +1,4 @@
 ' Stand-in for the VB6 compatibility library: a list box of the folders under Path.
-Imports System.Windows.Forms
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 

@@ -1,5 +1,4 @@
 ' Stand-in for the VB6 compatibility library: the helper functions that the form calls as VB6.Format and VB6.GetItemString.
-Imports System.Windows.Forms
 
 Namespace Microsoft.VisualBasic.Compatibility.VB6
 
