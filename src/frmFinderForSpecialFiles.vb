@@ -374,10 +374,10 @@ M:      iResponse = MsgBox(Err.Description, MsgBoxStyle.AbortRetryIgnore + MsgBo
         Me.Label5.Text = vers
         Dim sdate As String = ""
         sdate = System.Windows.Forms.Application.ExecutablePath
-        sdate = FileDateTime(sdate).ToString()
+        sdate = FileDateTime(sdate).ToString("d.M.yyyy H:mm:ss")
         Dim sp, sfile As String()
-        ' This expects the date part as day.month.year with dots and a space before the time.
-        ' Other culture formats shift the indexes. A one-digit day is padded to two digits.
+        ' The date part is day.month.year with dots and a space before the time, whatever the
+        ' culture. A one-digit day is padded to two digits.
         sp = Split(sdate, " ")
         sfile = Split(sp(0), ".")
         If Len(sfile(0)) = 1 Then sfile(0) = "0" + sfile(0)

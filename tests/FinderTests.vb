@@ -87,11 +87,22 @@ Public Class FinderTests
         Return p
     End Function
 
-    <Fact>
-    Public Sub StartFillsVersionLabels()
-        Assert.Equal("Program version: " & form.ProductVersion & ", Copyright John Sample 2011", form.Label5.Text)
-        Dim d As Date = File.GetLastWriteTime(Application.ExecutablePath)
-        Assert.StartsWith("File version: " & d.Year & "-" & MonthName(d.Month).Substring(0, 3).ToUpper & "-" & d.ToString("dd") & "T", form.Label6.Text)
+    <Theory>
+    <InlineData("fi-FI")>
+    <InlineData("en-US")>
+    Public Sub StartFillsVersionLabels(ByVal culture As String)
+        Dim before As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
+        Try
+            Using started As New frmFinderForSpecialFiles
+                started.Show()
+                Assert.Equal("Program version: " & started.ProductVersion & ", Copyright John Sample 2011", started.Label5.Text)
+                Dim d As Date = File.GetLastWriteTime(Application.ExecutablePath)
+                Assert.StartsWith("File version: " & d.Year & "-" & MonthName(d.Month).Substring(0, 3).ToUpper & "-" & d.ToString("dd") & "T", started.Label6.Text)
+            End Using
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = before
+        End Try
     End Sub
 
     ' The program's own way to a start folder: the stored folder, taken on Cancel.
