@@ -211,8 +211,11 @@ Friend Class frmFinderForSpecialFiles
         M = 0
         Dim full As Short
         full = CShort(lstFound.SelectedIndex)
+        ' Nothing is selected once the list is cleared, and a message item names no file.
+        If full < 0 Then Exit Sub
         Dim fname As String
         fname = VB6.GetItemString(Me.lstFound, full)
+        If Not System.IO.File.Exists(fname) Then Exit Sub
         Dim iFF As Short = FreeFile()
         Dim llen As Integer = CInt(FileLen(fname))
         s = Space(llen)

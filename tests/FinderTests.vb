@@ -218,6 +218,8 @@ Public Class FinderTests
         SearchContents("hello")
         Assert.Equal({"NO FILE WITH SELECTED STRING WAS FOUND IN FILE SELECTION"}, form.lstFound.Items.Cast(Of String)())
         Assert.Equal("0", form.txtCount.Text)
+        ' Clicking the message item opens no file.
+        form.lstFound.SelectedIndex = 0
 
         form.txtPatternA.Text = "*.cs"
         form.cmdStartSearch.PerformClick()
@@ -247,6 +249,8 @@ Public Class FinderTests
         ' The hit at 1001 shows characters 501 to 2201.
         Assert.Equal({far & " OK=find next place: " & New String("x"c, 500) & "hello" & New String("y"c, 1196)}, shown)
         Assert.Equal("before", Clipboard.GetText())
+        ' Nothing selected, as when the list is cleared: no file is opened.
+        form.lstFound.SelectedIndex = -1
     End Sub
 
     <Fact>
