@@ -170,12 +170,13 @@ Friend Class frmFinderForSpecialFiles
             lungfiles = 0
             ifiles = 0
             ' Dropping the first character turns "*.vb" into ".vb" so EndsWith can test the
-            ' extension. Pattern A must be non-empty here. The match is case-sensitive, so "X.VB"
-            ' does not match ".vb".
+            ' extension. An empty pattern A takes pattern B. The match ignores case, so "X.VB"
+            ' matches ".vb".
+            If spattern = "" Then spattern = spatternB
             spattern = spattern.Substring(1, Len(spattern) - 1)
             spatternB = spatternB.Substring(1, Len(spatternB) - 1)
             For i As Short = 0 To bml - 1
-                If sf_all(i).EndsWith(spattern) Or sf_all(i).EndsWith(spatternB) Then
+                If sf_all(i).EndsWith(spattern, StringComparison.OrdinalIgnoreCase) Or sf_all(i).EndsWith(spatternB, StringComparison.OrdinalIgnoreCase) Then
                     sf(ifiles) = sf_all(i)
                     Me.ListBox.Items.Add(sf(ifiles), chkInListbox.Checked)
                     lungfiles = lungfiles + FileLen(sf(ifiles))

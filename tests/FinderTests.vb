@@ -142,13 +142,15 @@ Public Class FinderTests
     <InlineData("", False, "1 files found in 1 folders", "one.vb")>
     <InlineData("*.txt", True, "4 files found in 3 folders", "one.vb a/two.vb b/four.txt c/inner/three.vb")>
     <InlineData("*.txt", False, "1 files found in 1 folders", "one.vb")>
-    Public Sub FileSearchListsMatchingFiles(ByVal patternB As String, ByVal subfolders As Boolean, ByVal amount As String, ByVal names As String)
+    <InlineData("*.txt", True, "1 files found in 3 folders", "b/four.txt", "")>
+    Public Sub FileSearchListsMatchingFiles(ByVal patternB As String, ByVal subfolders As Boolean, ByVal amount As String, ByVal names As String, Optional ByVal patternA As String = "*.vb")
         MakeFile("one.vb", "12345")
         MakeFile("a/two.vb", "1234567")
         MakeFile("b/four.txt", "123")
         MakeFile("b/five.vbx", "1")
         MakeFile("c/inner/three.vb", "")
         ChooseFolder(root)
+        form.txtPatternA.Text = patternA
         form.txtPatternB.Text = patternB
         form.chkIncludeSubfolders.Checked = subfolders
         form.chkInListbox.Checked = subfolders
