@@ -49,7 +49,7 @@ Friend Class frmFinderForSpecialFiles
         progBar.Minimum = 0
         ' The maximum is the count minus 1, so the loop index stays inside the bar's range.
         progBar.Maximum = CInt(ListBox.Items.Count - 1)
-        Dim I As Short
+        Dim I As Integer
         'search for file contents and find places for searched data
         For I = 0 To ListBox.Items.Count - 1
             progBar.Value = I
@@ -99,7 +99,7 @@ Friend Class frmFinderForSpecialFiles
         'write selected file names to selected file
         FileOpen(iFileNameSave, strFileNameSAVE, OpenMode.Output)
 
-        Dim len As Short
+        Dim len As Integer
         For len = 0 To lstItem.Items.Count - 1
             ' Every item is written, checked or not, one per line.
             PrintLine(iFileNameSave, lstItem.Items.Item(len))
@@ -147,7 +147,7 @@ Friend Class frmFinderForSpecialFiles
             ' The upper bound is the count minus 1, so an empty result gives 0 files.
             ifiles = 1 + sf.GetUpperBound(0)
             lungfiles = 0
-            For i As Short = 0 To ifiles - 1
+            For i As Integer = 0 To ifiles - 1
                 Me.ListBox.Items.Add(sf(i), chkInListbox.Checked)
                 lungfiles = lungfiles + FileLen(sf(i))
             Next
@@ -175,7 +175,7 @@ Friend Class frmFinderForSpecialFiles
             If spattern = "" Then spattern = spatternB
             spattern = spattern.Substring(1, Len(spattern) - 1)
             spatternB = spatternB.Substring(1, Len(spatternB) - 1)
-            For i As Short = 0 To bml - 1
+            For i As Integer = 0 To bml - 1
                 If sf_all(i).EndsWith(spattern, StringComparison.OrdinalIgnoreCase) Or sf_all(i).EndsWith(spatternB, StringComparison.OrdinalIgnoreCase) Then
                     sf(ifiles) = sf_all(i)
                     Me.ListBox.Items.Add(sf(ifiles), chkInListbox.Checked)
@@ -210,8 +210,8 @@ Friend Class frmFinderForSpecialFiles
         stxt = ""
         Dim M, loppu As Integer
         M = 0
-        Dim full As Short
-        full = CShort(lstFound.SelectedIndex)
+        Dim full As Integer
+        full = lstFound.SelectedIndex
         ' Nothing is selected once the list is cleared, and a message item names no file.
         If full < 0 Then Exit Sub
         Dim fname As String
