@@ -135,7 +135,7 @@ Friend Class frmFinderForSpecialFiles
         Dim ifiles As Integer
         If spatternB = "" Then
             If chkIncludeSubfolders.CheckState = CheckState.Checked Then
-                sf = System.IO.Directory.GetFiles(folderpath, spattern, System.IO.SearchOption.AllDirectories)
+                sf = fGetFilesReadable(folderpath, spattern)
                 Dim folders() As String = System.IO.Directory.GetDirectories(folderpath)
                 ' Only the immediate subfolders are counted. With 5 of them the upper bound is 4,
                 ' and 1 is added to give 5.
@@ -156,7 +156,7 @@ Friend Class frmFinderForSpecialFiles
             spattern_joint = "*.*"
             Dim sf_all() As String
             If chkIncludeSubfolders.CheckState = CheckState.Checked Then
-                sf_all = System.IO.Directory.GetFiles(folderpath, spattern_joint, System.IO.SearchOption.AllDirectories)
+                sf_all = fGetFilesReadable(folderpath, spattern_joint)
                 Dim folders() As String = System.IO.Directory.GetDirectories(folderpath)
                 ifolders = 1 + folders.GetUpperBound(0)
             Else
@@ -201,6 +201,19 @@ Friend Class frmFinderForSpecialFiles
 
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub
+
+    'Files in folderpath and its subfolders, like GetFiles with AllDirectories,
+    'but a subfolder that the user may not read is skipped
+    Private Function fGetFilesReadable(ByVal folderpath As String, ByVal spattern As String) As String()
+        Dim files As New List(Of String)(System.IO.Directory.GetFiles(folderpath, spattern, System.IO.SearchOption.TopDirectoryOnly))
+        For Each subfolder As String In System.IO.Directory.GetDirectories(folderpath)
+            Try
+                files.AddRange(fGetFilesReadable(subfolder, spattern))
+            Catch ex As UnauthorizedAccessException
+            End Try
+        Next
+        Return files.ToArray()
+    End Function
 
     'Search data from file, when user has selected file clicking
     'text in MsgBox declares appropriate the string surroundings

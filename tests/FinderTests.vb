@@ -18,6 +18,10 @@ Public Class FinderTests
     Private Shared Function XOpenDisplay(ByVal name As IntPtr) As IntPtr
     End Function
 
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Shared Function chmod(ByVal path As String, ByVal mode As Integer) As Integer
+    End Function
+
     ' Under the test host, Mono's own first XOpenDisplay (made after XInitThreads) now and then
     ' fails with "Could not open display"; a display opened once before it keeps it from failing.
     Shared Sub New()
@@ -149,12 +153,16 @@ Public Class FinderTests
         MakeFile("b/four.txt", "123")
         MakeFile("b/five.vbx", "1")
         MakeFile("c/inner/three.vb", "")
+        ' A subfolder that the user may not read is passed over (root may read it).
+        Dim locked As String = Directory.CreateDirectory(Path.Combine(root, "c/locked")).FullName
+        chmod(locked, 0)
         ChooseFolder(root)
         form.txtPatternA.Text = patternA
         form.txtPatternB.Text = patternB
         form.chkIncludeSubfolders.Checked = subfolders
         form.chkInListbox.Checked = subfolders
         form.cmdStartSearch.PerformClick()
+        chmod(locked, &O755)
         Dim expected = names.Split(" "c).Select(Function(n) Path.Combine(root, n)).ToArray()
         Assert.Equal(expected.OrderBy(Function(n) n), form.ListBox.Items.Cast(Of String)().OrderBy(Function(n) n))
         Assert.Equal(subfolders, form.ListBox.GetItemChecked(0))
