@@ -243,9 +243,9 @@ Friend Class frmFinderForSpecialFiles
         Dim kmin, kmax As Integer
         Dim nextpos As Integer = 1
         Dim Vastaus As Short
-        Vastaus = 1
+        Vastaus = vbOK
         M = 0
-        ' 1 is the OK result. Cancel, or setting Vastaus to 2, ends the loop.
+        ' Cancel, or setting Vastaus to vbCancel, ends the loop.
         Do While Vastaus = vbOK
             loppu = InStr(nextpos, stxt, sSEA)
             ' The next search starts one character after this hit, so overlapping hits are also
@@ -278,13 +278,13 @@ Friend Class frmFinderForSpecialFiles
                     If M >= 0 Then
                         M = M + 1
                     Else
-                        Vastaus = 2
+                        Vastaus = vbCancel
                     End If
                 Else
-                    Vastaus = 2
+                    Vastaus = vbCancel
                 End If
             Else
-                Vastaus = 2
+                Vastaus = vbCancel
             End If
         Loop
     End Sub
