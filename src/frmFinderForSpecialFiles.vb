@@ -48,7 +48,7 @@ Friend Class frmFinderForSpecialFiles
         'set progress bar for display
         progBar.Minimum = 0
         ' The maximum is the count minus 1, so the loop index stays inside the bar's range.
-        progBar.Maximum = CInt(ListBox.Items.Count - 1)
+        progBar.Maximum = ListBox.Items.Count - 1
         Dim I As Integer
         'search for file contents and find places for searched data
         For I = 0 To ListBox.Items.Count - 1
@@ -124,12 +124,6 @@ Friend Class frmFinderForSpecialFiles
         Dim folderpath As String = txtPath.Text
         Dim spattern As String = txtPatternA.Text.Trim
         Dim spatternB As String = txtPatternB.Text.Trim
-        Dim spattern_joint As String
-        If spatternB = "" Then
-            spattern_joint = spattern
-        Else
-            spattern_joint = spattern & " " & spatternB
-        End If
 
         Dim ifolders As Integer
         Dim ifiles As Integer
@@ -153,14 +147,13 @@ Friend Class frmFinderForSpecialFiles
             Next
         Else
             ' With two patterns every file is listed and then filtered by its ending.
-            spattern_joint = "*.*"
             Dim sf_all() As String
             If chkIncludeSubfolders.CheckState = CheckState.Checked Then
-                sf_all = fGetFilesReadable(folderpath, spattern_joint)
+                sf_all = fGetFilesReadable(folderpath, "*.*")
                 Dim folders() As String = System.IO.Directory.GetDirectories(folderpath)
                 ifolders = 1 + folders.GetUpperBound(0)
             Else
-                sf_all = System.IO.Directory.GetFiles(folderpath, spattern_joint, System.IO.SearchOption.TopDirectoryOnly)
+                sf_all = System.IO.Directory.GetFiles(folderpath, "*.*", System.IO.SearchOption.TopDirectoryOnly)
                 ifolders = 1
             End If
             Dim bml As Integer = 1 + sf_all.GetUpperBound(0)
@@ -244,7 +237,6 @@ Friend Class frmFinderForSpecialFiles
         Dim nextpos As Integer = 1
         Dim Vastaus As Short
         Vastaus = vbOK
-        M = 0
         ' Cancel, or setting Vastaus to vbCancel, ends the loop.
         Do While Vastaus = vbOK
             loppu = InStr(nextpos, stxt, sSEA)
@@ -294,13 +286,11 @@ Friend Class frmFinderForSpecialFiles
         ' The filter is made of description and pattern pairs joined by "|".
         Const NL As String = "|" 'New line just paste the eol character into the quotes
         Dim strFilter As String
-        Dim strDefExt As String
         Dim DefExt As String
         Dim iResponse As Short
 
         fGetFileNameSave = ""
         DefExt = "txt"
-        strDefExt = DefExt
         myComDlgSave.FileName = "*.txt"
         myComDlgSave.DefaultExt = DefExt
         myComDlgSave.Title = "Select the file name for saving!"
@@ -334,7 +324,6 @@ M:      iResponse = MsgBox(Err.Description, MsgBoxStyle.AbortRetryIgnore + MsgBo
         Dim ilen As Integer = 0
         sfilepath = Application.StartupPath & Me.sFinder
         Debug.WriteLine(sfilepath)
-        smsg = ""
         If System.IO.File.Exists(sfilepath) Then
             ifile = FreeFile()
             ilen = CInt(FileLen(sfilepath))
@@ -386,12 +375,8 @@ M:      iResponse = MsgBox(Err.Description, MsgBoxStyle.AbortRetryIgnore + MsgBo
     End Sub
 
     Private Sub frmFinderForSpecialFiles_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim vers As String = ""
-        vers = "Program version: " & Me.ProductVersion & ", Copyright " & My.Application.Info.Copyright
-        Me.Label5.Text = vers
-        Dim sdate As String = ""
-        sdate = System.Windows.Forms.Application.ExecutablePath
-        sdate = FileDateTime(sdate).ToString("d.M.yyyy H:mm:ss")
+        Me.Label5.Text = "Program version: " & Me.ProductVersion & ", Copyright " & My.Application.Info.Copyright
+        Dim sdate As String = FileDateTime(Application.ExecutablePath).ToString("d.M.yyyy H:mm:ss")
         Dim sp, sfile As String()
         ' The date part is day.month.year with dots and a space before the time, whatever the
         ' culture. A one-digit day is padded to two digits.
