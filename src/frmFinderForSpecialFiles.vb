@@ -110,7 +110,7 @@ Friend Class frmFinderForSpecialFiles
     Public Sub cmdStartSearch_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdStartSearch.Click
         ' txtPath only becomes visible once a folder has been chosen or loaded.
         If Me.txtPath.Visible = False Then Exit Sub
-        Dim lungfiles As Long
+        Dim ltotalsize As Long
         ' A length of 3 or less rejects a drive root such as "C:\".
         If Len(txtPath.Text.Trim) <= 3 Then
             MsgBox("You cannot select " & txtPath.Text & " as starting point." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Please select a real folder", MsgBoxStyle.Critical, "Exiting")
@@ -140,10 +140,10 @@ Friend Class frmFinderForSpecialFiles
             End If
             ' The upper bound is the count minus 1, so an empty result gives 0 files.
             ifiles = 1 + sf.GetUpperBound(0)
-            lungfiles = 0
+            ltotalsize = 0
             For i As Integer = 0 To ifiles - 1
                 Me.ListBox.Items.Add(sf(i), chkInListbox.Checked)
-                lungfiles = lungfiles + FileLen(sf(i))
+                ltotalsize = ltotalsize + FileLen(sf(i))
             Next
         Else
             ' With two patterns every file is listed and then filtered by its ending.
@@ -156,11 +156,11 @@ Friend Class frmFinderForSpecialFiles
                 sf_all = System.IO.Directory.GetFiles(folderpath, "*.*", System.IO.SearchOption.TopDirectoryOnly)
                 ifolders = 1
             End If
-            Dim bml As Integer = 1 + sf_all.GetUpperBound(0)
+            Dim iallfiles As Integer = 1 + sf_all.GetUpperBound(0)
             ' This is sized for every file and trimmed below to the matches. With no matches it
             ' becomes an empty array.
-            ReDim sf(bml - 1)
-            lungfiles = 0
+            ReDim sf(iallfiles - 1)
+            ltotalsize = 0
             ifiles = 0
             ' Dropping the first character turns "*.vb" into ".vb" so EndsWith can test the
             ' extension. An empty pattern A takes pattern B. The match ignores case, so "X.VB"
@@ -168,11 +168,11 @@ Friend Class frmFinderForSpecialFiles
             If spattern = "" Then spattern = spatternB
             spattern = spattern.Substring(1, Len(spattern) - 1)
             spatternB = spatternB.Substring(1, Len(spatternB) - 1)
-            For i As Integer = 0 To bml - 1
+            For i As Integer = 0 To iallfiles - 1
                 If sf_all(i).EndsWith(spattern, StringComparison.OrdinalIgnoreCase) Or sf_all(i).EndsWith(spatternB, StringComparison.OrdinalIgnoreCase) Then
                     sf(ifiles) = sf_all(i)
                     Me.ListBox.Items.Add(sf(ifiles), chkInListbox.Checked)
-                    lungfiles = lungfiles + FileLen(sf(ifiles))
+                    ltotalsize = ltotalsize + FileLen(sf(ifiles))
                     ifiles += 1
                 End If
             Next
@@ -181,7 +181,7 @@ Friend Class frmFinderForSpecialFiles
 
         Me.txtAmount.Text = ifiles.ToString() & " files found in " & ifolders.ToString() & " folders"
         ' The total is shown with group separators, e.g. 1234567 becomes "1,234,567".
-        Me.txtSize.Text = "Size of files found under " & Chr(13) & Chr(10) & folderpath & Chr(13) & Chr(10) & " = " & VB6.Format(lungfiles, "#,###,###,##0") & " bytes"
+        Me.txtSize.Text = "Size of files found under " & Chr(13) & Chr(10) & folderpath & Chr(13) & Chr(10) & " = " & VB6.Format(ltotalsize, "#,###,###,##0") & " bytes"
         bNoFile = False
         ' An empty list still gets a message item. Because of that, cmdContents tests bNoFile
         ' rather than the item count.
