@@ -113,7 +113,7 @@ Friend Class frmFinderForSpecialFiles
         Dim ltotalsize As Long
         ' A length of 3 or less rejects a drive root such as "C:\".
         If Len(txtPath.Text.Trim) <= 3 Then
-            MsgBox("You cannot select " & txtPath.Text & " as starting point." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Please select a real folder", MsgBoxStyle.Critical, "Exiting")
+            MsgBox("You cannot select " & txtPath.Text & " as starting point." & vbCrLf & vbCrLf & "Please select a real folder", MsgBoxStyle.Critical, "Exiting")
             Exit Sub
         End If
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
@@ -181,7 +181,7 @@ Friend Class frmFinderForSpecialFiles
 
         Me.txtAmount.Text = ifiles.ToString() & " files found in " & ifolders.ToString() & " folders"
         ' The total is shown with group separators, e.g. 1234567 becomes "1,234,567".
-        Me.txtSize.Text = "Size of files found under " & Chr(13) & Chr(10) & folderpath & Chr(13) & Chr(10) & " = " & VB6.Format(ltotalsize, "#,###,###,##0") & " bytes"
+        Me.txtSize.Text = "Size of files found under " & vbCrLf & folderpath & vbCrLf & " = " & VB6.Format(ltotalsize, "#,###,###,##0") & " bytes"
         bNoFile = False
         ' An empty list still gets a message item. Because of that, cmdContents tests bNoFile
         ' rather than the item count.
@@ -261,7 +261,7 @@ Friend Class frmFinderForSpecialFiles
                 tmp = s.Substring(kmin - 1, kmax - kmin + 1)
                 If tmp <> "" Then
                     'Replace double empty rows with single empty row
-                    tmp = Replace(tmp, Chr(13) & Chr(10) & Chr(13) & Chr(10), Chr(13) & Chr(10))
+                    tmp = Replace(tmp, vbCrLf & vbCrLf, vbCrLf)
                     If chkCopyMsgBox.Checked = True Then
                         Clipboard.Clear()
                         Clipboard.SetText(tmp)
