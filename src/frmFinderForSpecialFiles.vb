@@ -20,7 +20,7 @@ Friend Class frmFinderForSpecialFiles
     ''' This is shared with lstFound_SelectedIndexChanged, which searches with the text from the
     ''' last content search.
     ''' </summary>
-    Dim sSEA As String  'search text
+    Dim sSearch As String  'search text
     Dim sf() As String
     'main routine, which writes form
     ' -  display only form elements for file name search
@@ -32,14 +32,14 @@ Friend Class frmFinderForSpecialFiles
             Exit Sub
         End If
         MsgBox(ListBox.Items.Count, MsgBoxStyle.ApplicationModal, "count now")
-        sSEA = Trim(txtSearch.Text)
+        sSearch = Trim(txtSearch.Text)
 
         'display case sensitive search text
         If optCaseSensitive(1).Checked = True Then
-            ' When the search is not case-sensitive, sSEA is kept in upper case and the file text
-            ' is upper-cased too. The box shows the lower-case form.
-            sSEA = sSEA.ToUpper
-            txtSearch.Text = sSEA.ToLower()
+            ' When the search is not case-sensitive, sSearch is kept in upper case and the file
+            ' text is upper-cased too. The box shows the lower-case form.
+            sSearch = sSearch.ToUpper
+            txtSearch.Text = sSearch.ToLower()
         End If
 
         'clean display box
@@ -65,7 +65,7 @@ Friend Class frmFinderForSpecialFiles
                     FileGet(iFF, s, -1, False)
                     FileClose(iFF)
                     If optCaseSensitive(1).Checked = True Then s = UCase(s)
-                    If InStr(s, sSEA) > 0 Then lstFound.Items.Add(smfname)
+                    If InStr(s, sSearch) > 0 Then lstFound.Items.Add(smfname)
                 End If
             End If
         Next I
@@ -214,14 +214,14 @@ Friend Class frmFinderForSpecialFiles
 
         Dim s, stxt As String
         stxt = ""
-        Dim M, loppu As Integer
-        M = 0
-        Dim full As Integer
-        full = lstFound.SelectedIndex
+        Dim ihits, loppu As Integer
+        ihits = 0
+        Dim iselected As Integer
+        iselected = lstFound.SelectedIndex
         ' Nothing is selected once the list is cleared, and a message item names no file.
-        If full < 0 Then Exit Sub
+        If iselected < 0 Then Exit Sub
         Dim fname As String
-        fname = VB6.GetItemString(Me.lstFound, full)
+        fname = VB6.GetItemString(Me.lstFound, iselected)
         If Not System.IO.File.Exists(fname) Then Exit Sub
         Dim iFF As Short = FreeFile()
         Dim llen As Integer = CInt(FileLen(fname))
@@ -239,7 +239,7 @@ Friend Class frmFinderForSpecialFiles
         Vastaus = vbOK
         ' Cancel, or setting Vastaus to vbCancel, ends the loop.
         Do While Vastaus = vbOK
-            loppu = InStr(nextpos, stxt, sSEA)
+            loppu = InStr(nextpos, stxt, sSearch)
             ' The next search starts one character after this hit, so overlapping hits are also
             ' shown.
             If loppu <> 0 Then nextpos = loppu + 1
@@ -267,8 +267,8 @@ Friend Class frmFinderForSpecialFiles
                         Clipboard.SetText(tmp)
                     End If
                     Vastaus = MsgBox(tmp, MsgBoxStyle.Information + MsgBoxStyle.OkCancel, fname & " OK=find next place")
-                    If M >= 0 Then
-                        M = M + 1
+                    If ihits >= 0 Then
+                        ihits = ihits + 1
                     Else
                         Vastaus = vbCancel
                     End If
