@@ -74,20 +74,20 @@ Friend Class frmFinderForSpecialFiles
     End Sub
 
     Private Sub cmdSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSave.Click
-        Dim lstItem As Object
+        Dim lstSave As Object
         'Select listbox for file names to save
         If optSave(0).Checked = True Then
             ' Object lets the same Items code work for both list types.
-            lstItem = Me.ListBox
+            lstSave = Me.ListBox
         ElseIf optSave(1).Checked = True Then
-            lstItem = Me.lstFound
+            lstSave = Me.lstFound
         Else
             MsgBox("No selection!", MsgBoxStyle.Exclamation, "Exiting")
             Exit Sub
         End If
 
         'there are no file names
-        If lstItem.Items.Count = 0 Then
+        If lstSave.Items.Count = 0 Then
             MsgBox("No files names to save!", MsgBoxStyle.Exclamation, "Exiting")
             Exit Sub
         End If
@@ -99,11 +99,11 @@ Friend Class frmFinderForSpecialFiles
         'write selected file names to selected file
         FileOpen(iFileNameSave, strFileNameSAVE, OpenMode.Output)
 
-        Dim len As Integer
-        For len = 0 To lstItem.Items.Count - 1
+        Dim i As Integer
+        For i = 0 To lstSave.Items.Count - 1
             ' Every item is written, checked or not, one per line.
-            PrintLine(iFileNameSave, lstItem.Items.Item(len))
-        Next len
+            PrintLine(iFileNameSave, lstSave.Items.Item(i))
+        Next i
         FileClose(iFileNameSave)
     End Sub
 
@@ -282,9 +282,9 @@ Friend Class frmFinderForSpecialFiles
     End Sub
 
     Private Function fGetFileNameSave() As String
-        On Error GoTo M
+        On Error GoTo ErrorHandler
         ' The filter is made of description and pattern pairs joined by "|".
-        Const NL As String = "|" 'New line just paste the eol character into the quotes
+        Const SEP As String = "|"
         Dim strFilter As String
         Dim DefExt As String
         Dim iResponse As Short
@@ -294,19 +294,19 @@ Friend Class frmFinderForSpecialFiles
         myComDlgSave.FileName = "*.txt"
         myComDlgSave.DefaultExt = DefExt
         myComDlgSave.Title = "Select the file name for saving!"
-        strFilter = "Score data (." & DefExt & ")" & NL & "*." & DefExt & NL & "All files (*.*)" & NL & "*.*"
+        strFilter = "Score data (." & DefExt & ")" & SEP & "*." & DefExt & SEP & "All files (*.*)" & SEP & "*.*"
         myComDlgSave.Filter = strFilter
         myComDlgSave.FilterIndex = 1
-        ' From here on, an error jumps to L and returns the "" already set.
-        On Error GoTo L
+        ' From here on, an error jumps to Done and returns the "" already set.
+        On Error GoTo Done
         If myComDlgSave.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             fGetFileNameSave = myComDlgSave.FileName
         Else
             fGetFileNameSave = ""
         End If
-L:      Exit Function
+Done:   Exit Function
 ' Retry runs the failing statement again. Ignore continues after it.
-M:      iResponse = MsgBox(Err.Description, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Critical, "JDS informs of error")
+ErrorHandler: iResponse = MsgBox(Err.Description, MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Critical, "JDS informs of error")
         Select Case iResponse
             Case MsgBoxResult.Abort
                 Exit Function
