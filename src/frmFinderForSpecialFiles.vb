@@ -320,27 +320,27 @@ ErrorHandler: iResponse = MsgBox(Err.Description, MsgBoxStyle.AbortRetryIgnore +
     Private Sub cmdSelectFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelectFolder.Click
         Dim sfilepath As String = ""
         Dim ifile As Integer = 0
-        Dim smsg As String = ""
+        Dim sfolder As String = ""
         Dim ilen As Integer = 0
         sfilepath = Application.StartupPath & Me.sFinder
         Debug.WriteLine(sfilepath)
         If System.IO.File.Exists(sfilepath) Then
             ifile = FreeFile()
             ilen = CInt(FileLen(sfilepath))
-            ' An empty ini file leaves smsg as "", so no folder is preselected.
+            ' An empty ini file leaves sfolder as "", so no folder is preselected.
             If ilen > 0 Then
-                smsg = Space(ilen)
+                sfolder = Space(ilen)
                 FileOpen(ifile, sfilepath, OpenMode.Binary, OpenAccess.Default, OpenShare.Default, -1)
-                FileGet(ifile, smsg, -1, False)
+                FileGet(ifile, sfolder, -1, False)
                 FileClose()
             End If
         End If
-        Debug.WriteLine(smsg)
+        Debug.WriteLine(sfolder)
         Me.txtPath.Enabled = True
         Me.mydir.Enabled = True
-        Me.dlgSelectfolder.Description = "Select starting folder for search. If you click 'Cancel', data comes from an ini-file. Also if you click 'Ok' immediately the same happens. Default folder is: " & smsg & ". You can select another folder and then click 'OK'."
+        Me.dlgSelectfolder.Description = "Select starting folder for search. If you click 'Cancel', data comes from an ini-file. Also if you click 'Ok' immediately the same happens. Default folder is: " & sfolder & ". You can select another folder and then click 'OK'."
         Me.dlgSelectfolder.ShowNewFolderButton = False
-        Me.dlgSelectfolder.SelectedPath = smsg
+        Me.dlgSelectfolder.SelectedPath = sfolder
         If dlgSelectfolder.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.sStartFolder = Me.dlgSelectfolder.SelectedPath
             Me.mydir.Path = Me.sStartFolder
@@ -353,20 +353,20 @@ ErrorHandler: iResponse = MsgBox(Err.Description, MsgBoxStyle.AbortRetryIgnore +
             ' as the path.
             If System.IO.File.Exists(sfilepath) Then Kill(sfilepath)
             ifile = FreeFile()
-            smsg = Me.sStartFolder
+            sfolder = Me.sStartFolder
             FileOpen(ifile, sfilepath, OpenMode.Binary, OpenAccess.Default)
-            FilePut(ifile, smsg)
+            FilePut(ifile, sfolder)
             FileClose()
         Else
             ' On Cancel the stored folder is used only if it still exists. Otherwise txtPath stays
             ' hidden and the file search does nothing.
-            If System.IO.Directory.Exists(smsg) Then
+            If System.IO.Directory.Exists(sfolder) Then
                 Debug.WriteLine("exists")
                 Me.txtPath.Visible = True
                 Me.mydir.Visible = True
-                Me.mydir.Path = smsg
+                Me.mydir.Path = sfolder
                 Me.mydir.Refresh()
-                Me.txtPath.Text = smsg
+                Me.txtPath.Text = sfolder
             End If
         End If
         ' These are disabled again so the path changes only through the dialog.
